@@ -51,6 +51,73 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
+    ''' Checks the numeric boxes of the image capture tab against the ranges their labels show. An
+    ''' empty box passes, because it leaves the scanner's own value.
+    ''' </summary>
+    Private Function chkImgSnpData() As Boolean
+        Return chkDataRange(txtImgSnp00, "露出時間", 0, 7874) AndAlso chkDataRange(txtImgSnp01, "許容デルタ", 0, 255) _
+            AndAlso chkDataRange(txtImgSnp02, "更新回数", 0, 10) AndAlso chkDataRange(txtImgSnp03, "ホワイト値", 0, 255) _
+            AndAlso chkDataRange(txtImgSnp04, "ターゲットポイント", 0, 99)
+    End Function
+
+    ''' <summary>
+    ''' Checks the numeric boxes of the image processing tab, as chkImgSnpData does.
+    ''' </summary>
+    Private Function chkImgShpData() As Boolean
+        Return chkDataRange(txtImgShp00, "JPGイメージ品質", 0, 100) AndAlso chkDataRange(txtImgShp01, "ガンマ補正", 0, 1000) _
+            AndAlso chkDataRange(txtImgShp02, "エッジフィルタ", 0, 24) AndAlso chkDataRange(txtImgShp03, "テキストイメージフィルタ", 0, 255) _
+            AndAlso chkDataRange(txtImgShp04, "左", 0, 843) AndAlso chkDataRange(txtImgShp05, "右", 0, 843) _
+            AndAlso chkDataRange(txtImgShp06, "上", 0, 639) AndAlso chkDataRange(txtImgShp07, "下", 0, 639) _
+            AndAlso chkDataRange(txtImgShp08, "マージン", 0, 238)
+    End Function
+
+    ''' <summary>
+    ''' An out-of-range box brings its tab to the front, gets a warning box and the focus, and
+    ''' returns False.
+    ''' </summary>
+    Private Function chkDataRange(ByVal txtBox As TextBox, ByVal strName As String, ByVal intMin As Integer, ByVal intMax As Integer) As Boolean
+        Dim iVal As Integer
+        If String.IsNullOrEmpty(txtBox.Text.Trim) Then Return True
+        If Integer.TryParse(txtBox.Text.Trim, iVal) AndAlso iVal >= intMin AndAlso iVal <= intMax Then Return True
+        TabControl1.SelectedTab = If(txtBox.Name.StartsWith("txtImgSnp"), TabPage1, TabPage2)
+        MessageBox.Show("<" & strName & ">に範囲外の値が入力されています。", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        txtBox.Focus()
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Builds the IMGSNP command: each combo sends its value, each box that is not empty its number.
+    ''' </summary>
+    Private Function MakeImgSnpCommand() As String
+        Return "IMGSNP" & CmbCommand(cmbImgSnp00, "P") & CmbCommand(cmbImgSnp01, "B") & CmbCommand(cmbImgSnp02, "L") _
+            & CmbCommand(cmbImgSnp03, "T") & CmbCommand(cmbImgSnp04, "G") _
+            & TxtCommand(txtImgSnp00, "E") & TxtCommand(txtImgSnp01, "D") & TxtCommand(txtImgSnp02, "U") _
+            & TxtCommand(txtImgSnp03, "W") & TxtCommand(txtImgSnp04, "%") & "."
+    End Function
+
+    ''' <summary>
+    ''' Builds the IMGSHP command. cmbImgShp02 holds plain strings and sends its list index.
+    ''' </summary>
+    Private Function MakeImgShpCommand() As String
+        Return "IMGSHP" & CmbCommand(cmbImgShp00, "F") & CmbCommand(cmbImgShp01, "D") & cmbImgShp02.SelectedIndex & "I" _
+            & CmbCommand(cmbImgShp03, "IR") & CmbCommand(cmbImgShp04, "IB") & CmbCommand(cmbImgShp05, "C") _
+            & CmbCommand(cmbImgShp06, "A") & CmbCommand(cmbImgShp07, "H") & CmbCommand(cmbImgShp08, "P") _
+            & CmbCommand(cmbImgShp09, "S") & CmbCommand(cmbImgShp10, "V") & CmbCommand(cmbImgShp11, "IF") _
+            & TxtCommand(txtImgShp00, "J") & TxtCommand(txtImgShp01, "K") & TxtCommand(txtImgShp02, "E") _
+            & TxtCommand(txtImgShp03, "U") & TxtCommand(txtImgShp04, "L") & TxtCommand(txtImgShp05, "R") _
+            & TxtCommand(txtImgShp06, "T") & TxtCommand(txtImgShp07, "B") & TxtCommand(txtImgShp08, "M") & "."
+    End Function
+
+    Private Function CmbCommand(ByVal cmbBox As ComboBox, ByVal strLetter As String) As String
+        Return CType(cmbBox.SelectedItem, CmbItemList).ItemData & strLetter
+    End Function
+
+    Private Function TxtCommand(ByVal txtBox As TextBox, ByVal strLetter As String) As String
+        If String.IsNullOrEmpty(txtBox.Text.Trim) Then Return ""
+        Return CInt(txtBox.Text.Trim) & strLetter
+    End Function
+
+    ''' <summary>
     ''' Loads both option groups from strFileName into the form. Returns False without touching the
     ''' form when the file does not exist, and returns False after a warning box when any exception
     ''' is thrown.

@@ -355,7 +355,8 @@ Partial Public Class frmMain
             txtImgShp05.TextChanged, txtImgShp07.TextChanged, txtImgShp06.TextChanged, txtImgShp08.TextChanged
 
         Dim wTextbox As TextBox = sender
-        ' The minimum length is 1, so an empty box counts as invalid, just like a non-digit.
+        ' Text shorter than the minimum length 1, an empty box, is accepted and stays empty. Only
+        ' a non-digit puts back the last accepted text.
         Dim wLenMin As Short = 1
         Dim wIsNum As Boolean = True
 
