@@ -129,20 +129,16 @@ Public Class frmTerminal
     End Sub
 
     '-------------------------------------------------------------------------------
-    '　[トリガON]ボタンクリック
+    '　[トリガON]・[トリガOFF]ボタンクリック
     '-------------------------------------------------------------------------------
-    Private Sub btnTrOn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTrOn.Click
-        Dim wIntRet As Integer = WelHwCom_TrgOn(gTypComInf(ComSettingNo).ComID)
-        If wIntRet < 0 Then
-            DllErrMessage(wIntRet)
-        End If
-    End Sub
+    Private Sub btnTrOnOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTrOn.Click, btnTrOff.Click
+        Dim wIntRet As Integer
 
-    '-------------------------------------------------------------------------------
-    '　[トリガOFF]ボタンクリック
-    '-------------------------------------------------------------------------------
-    Private Sub btnTrOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTrOff.Click
-        Dim wIntRet As Integer = WelHwCom_TrgOff(gTypComInf(ComSettingNo).ComID)
+        If sender Is btnTrOn Then
+            wIntRet = WelHwCom_TrgOn(gTypComInf(ComSettingNo).ComID)
+        Else
+            wIntRet = WelHwCom_TrgOff(gTypComInf(ComSettingNo).ComID)
+        End If
         If wIntRet < 0 Then
             DllErrMessage(wIntRet)
         End If

@@ -15,11 +15,7 @@ Friend Module TestApp
 
     ''' <summary>Starts the program, or starts it again after closing its main window.</summary>
     Friend Sub Start()
-        If pMain IsNot Nothing Then
-            pMain.Invoke(Sub() pMain.Close())
-            pThread.Join(10000)
-        End If
-        pMain = Nothing
+        [Stop]()
         pThread = New Threading.Thread(Sub() GetType(frmMain).Assembly.EntryPoint.Invoke(Nothing, {New String() {}}))
         pThread.IsBackground = True
         pThread.SetApartmentState(Threading.ApartmentState.STA)
@@ -33,6 +29,20 @@ Friend Module TestApp
                          AddHandler wTimer.Tick, AddressOf Watch
                          wTimer.Start()
                      End Sub)
+        AddHandler AppDomain.CurrentDomain.DomainUnload, AddressOf [Stop]
+    End Sub
+
+    ''' <summary>Closes the main window, which ends the program, before the tests' domain goes.</summary>
+    Private Sub [Stop]()
+        If pMain Is Nothing Then Return
+        RemoveHandler AppDomain.CurrentDomain.DomainUnload, AddressOf [Stop]
+        ' The connection dialog is only hidden when it closes: disposed here, it is not left to a finalizer.
+        pMain.Invoke(Sub()
+                         Global.diBar2D_WIN.My.MyProject.Forms.frmComSetting = Nothing
+                         pMain.Close()
+                     End Sub)
+        pThread.Join(10000)
+        pMain = Nothing
     End Sub
 
     ''' <summary>Runs a test's code on the program's thread, then checks that every dialog was expected.</summary>
