@@ -6,11 +6,14 @@ Public Class frmPicture
     Public ImgFileName As String
 
     ''' <summary>
-    ''' The picture is made from the file's bytes, so the file is not held open while it is shown.
-    ''' The window scrolls when the picture is larger than it.
+    ''' The picture is read from the file's bytes and copied, so the file is not held open while it
+    ''' is shown (a picture drawn straight from its stream shows blank under Mono). The window scrolls
+    ''' when the picture is larger than it.
     ''' </summary>
     Private Sub frmPicture_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        picImage.Image = New System.Drawing.Bitmap(New MemoryStream(File.ReadAllBytes(ImgFileName)))
+        Using wStream As New MemoryStream(File.ReadAllBytes(ImgFileName)), wImage As Image = Image.FromStream(wStream)
+            picImage.Image = New Bitmap(wImage)
+        End Using
         Me.Text = Path.GetFileName(ImgFileName)
     End Sub
 

@@ -57,12 +57,12 @@ Partial Class frmTerminal
         '
         Me.lblComSetting.Location = New System.Drawing.Point(8, 32)
         Me.lblComSetting.Name = "lblComSetting"
-        Me.lblComSetting.Size = New System.Drawing.Size(696, 24)
+        Me.lblComSetting.Size = New System.Drawing.Size(696, 40)
         Me.lblComSetting.TabIndex = 1
         '
         'lblSerialCmnd
         '
-        Me.lblSerialCmnd.Location = New System.Drawing.Point(8, 64)
+        Me.lblSerialCmnd.Location = New System.Drawing.Point(8, 80)
         Me.lblSerialCmnd.Name = "lblSerialCmnd"
         Me.lblSerialCmnd.Size = New System.Drawing.Size(120, 24)
         Me.lblSerialCmnd.TabIndex = 2
@@ -72,14 +72,14 @@ Partial Class frmTerminal
         'txtSerialCmnd
         '
         Me.txtSerialCmnd.ImeMode = System.Windows.Forms.ImeMode.Disable
-        Me.txtSerialCmnd.Location = New System.Drawing.Point(128, 64)
+        Me.txtSerialCmnd.Location = New System.Drawing.Point(128, 80)
         Me.txtSerialCmnd.Name = "txtSerialCmnd"
         Me.txtSerialCmnd.Size = New System.Drawing.Size(472, 22)
         Me.txtSerialCmnd.TabIndex = 3
         '
         'btnSend
         '
-        Me.btnSend.Location = New System.Drawing.Point(608, 56)
+        Me.btnSend.Location = New System.Drawing.Point(608, 72)
         Me.btnSend.Name = "btnSend"
         Me.btnSend.Size = New System.Drawing.Size(96, 40)
         Me.btnSend.TabIndex = 4
@@ -88,7 +88,7 @@ Partial Class frmTerminal
         '
         'lblResponse
         '
-        Me.lblResponse.Location = New System.Drawing.Point(8, 104)
+        Me.lblResponse.Location = New System.Drawing.Point(8, 120)
         Me.lblResponse.Name = "lblResponse"
         Me.lblResponse.Size = New System.Drawing.Size(120, 24)
         Me.lblResponse.TabIndex = 5
@@ -97,7 +97,7 @@ Partial Class frmTerminal
         '
         'txtResponse
         '
-        Me.txtResponse.Location = New System.Drawing.Point(128, 104)
+        Me.txtResponse.Location = New System.Drawing.Point(128, 120)
         Me.txtResponse.Multiline = True
         Me.txtResponse.Name = "txtResponse"
         Me.txtResponse.ReadOnly = True
@@ -107,7 +107,7 @@ Partial Class frmTerminal
         '
         'btnTrOn
         '
-        Me.btnTrOn.Location = New System.Drawing.Point(128, 312)
+        Me.btnTrOn.Location = New System.Drawing.Point(128, 328)
         Me.btnTrOn.Name = "btnTrOn"
         Me.btnTrOn.Size = New System.Drawing.Size(96, 40)
         Me.btnTrOn.TabIndex = 7
@@ -116,7 +116,7 @@ Partial Class frmTerminal
         '
         'btnTrOff
         '
-        Me.btnTrOff.Location = New System.Drawing.Point(232, 312)
+        Me.btnTrOff.Location = New System.Drawing.Point(232, 328)
         Me.btnTrOff.Name = "btnTrOff"
         Me.btnTrOff.Size = New System.Drawing.Size(96, 40)
         Me.btnTrOff.TabIndex = 8
@@ -125,7 +125,7 @@ Partial Class frmTerminal
         '
         'btnRecvStop
         '
-        Me.btnRecvStop.Location = New System.Drawing.Point(336, 312)
+        Me.btnRecvStop.Location = New System.Drawing.Point(336, 328)
         Me.btnRecvStop.Name = "btnRecvStop"
         Me.btnRecvStop.Size = New System.Drawing.Size(96, 40)
         Me.btnRecvStop.TabIndex = 9
@@ -134,7 +134,7 @@ Partial Class frmTerminal
         '
         'btnComStop
         '
-        Me.btnComStop.Location = New System.Drawing.Point(608, 312)
+        Me.btnComStop.Location = New System.Drawing.Point(608, 328)
         Me.btnComStop.Name = "btnComStop"
         Me.btnComStop.Size = New System.Drawing.Size(96, 40)
         Me.btnComStop.TabIndex = 10
@@ -146,7 +146,7 @@ Partial Class frmTerminal
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.LavenderBlush
-        Me.ClientSize = New System.Drawing.Size(714, 363)
+        Me.ClientSize = New System.Drawing.Size(714, 379)
         Me.Controls.Add(Me.btnComStop)
         Me.Controls.Add(Me.btnRecvStop)
         Me.Controls.Add(Me.btnTrOff)

@@ -88,6 +88,11 @@ Public Class ScannerTests
                 Dim p As frmPicture = Application.OpenForms.OfType(Of frmPicture).Single
                 Assert.Equal(Path.GetFileName(wFile), p.Text)
                 Assert.Equal(New Drawing.Size(320, 422), p.picImage.Image.Size)
+                WaitUntil(Function() False, 1)
+                Using wShown As New Drawing.Bitmap(1, 1), g As Drawing.Graphics = Drawing.Graphics.FromImage(wShown)
+                    g.CopyFromScreen(p.PointToScreen(New Drawing.Point(100, 50)), Drawing.Point.Empty, New Drawing.Size(1, 1))
+                    Assert.InRange(CInt(wShown.GetPixel(0, 0).R), 26 - 8, 26 + 8)
+                End Using
                 Using wImg As Drawing.Image = Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(wFile)))
                     Assert.Equal(Drawing.Imaging.ImageFormat.Jpeg.Guid, wImg.RawFormat.Guid)
                 End Using
