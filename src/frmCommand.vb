@@ -171,10 +171,9 @@ Public Class frmCommand
         ' StreamReaderを閉じる
         sr.Close()
 
-        ' This splits on the first character of NewLine only, the CR. "A" & vbCrLf & "B" gives "A"
-        ' and vbLf & "B", and the Trim in timerCmnd_Tick strips the leftover LF. An empty file
-        ' yields one empty element, so the run ends after a single tick.
-        pStrReadBuf = StrWork.Split(CChar(System.Environment.NewLine))
+        ' A line may end in CR LF, CR or LF. An empty file yields one empty element, so the run
+        ' ends after a single tick.
+        pStrReadBuf = StrWork.Split(New String() {vbCrLf, vbCr, vbLf}, StringSplitOptions.None)
 
         ' The terminal's send and control buttons are locked so manual commands cannot interleave
         ' with the file's commands.

@@ -59,6 +59,11 @@ Public Class TerminalTests
                 Assert.Equal("IMGSNP1P.<ACK>|IMGSNP0B.<ACK>|コマンド.<ENQ>|", t.txtResponse.Text.Replace(Environment.NewLine, "|"))
                 Assert.Equal(wFile, GetINIValue("FILENAME2", "CMND_FILE", gStrIniFileName))
 
+                File.WriteAllText(wFile, "IMGSNP1P." & vbLf & "HELLO." & vbCr & "IMGSNP0B." & vbLf)
+                c.btnExec.PerformClick()
+                Assert.True(WaitUntil(Function() t.btnSend.Enabled))
+                Assert.Equal("IMGSNP1P.<ACK>|HELLO.<ENQ>|IMGSNP0B.<ACK>|", t.txtResponse.Text.Replace(Environment.NewLine, "|"))
+
                 File.WriteAllText(wFile, "IMGSNP1T." & vbCrLf & "IMGSNP1P." & vbCrLf)
                 c.btnExec.PerformClick()
                 Assert.False(WaitUntil(Function() t.btnSend.Enabled, 1))
