@@ -65,7 +65,7 @@ Module GblComm
     Public gStrCurrentFolder As String          ' Imgsファイルフォルダ名
     Public gStrImgsFileName As String           ' Imgsファイル名
     Public gIntActivePortIndex As Integer       ' アクティブなスキャナ番号
-    Public gTermmialClose As eCloseReason       ' ターミナル画面を閉じる理由
+    Public gTerminalClose As eCloseReason       ' ターミナル画面を閉じる理由
     Public gImgWaiting As eImgWait              ' 撮影応答待ち状態
     Public gTypComInf(2) As typComInf           ' スキャナ接続情報
     Public gFrmTerminal(2) As frmTerminal       ' ターミナル画面

@@ -241,7 +241,7 @@ Public Class frmCommand
             ' コマンドセット
             gFrmTerminal(ComSettingNo).txtSerialCmnd.Text = pStrReadBuf(pIntCmndLine)
             ' コマンド送出
-            gFrmTerminal(ComSettingNo).SendComand()
+            gFrmTerminal(ComSettingNo).SendCommand()
         End If
 
         '========================================================================

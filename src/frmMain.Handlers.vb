@@ -23,7 +23,7 @@ Partial Public Class frmMain
         gStrCurrentFolder = ""                  ' Kimファイルフォルダ名
         gStrImgsFileName = ""                   ' Imgsファイル
         ' No close reason yet. It is set only when this program closes a terminal itself.
-        gTermmialClose = eCloseReason.None
+        gTerminalClose = eCloseReason.None
         gImgWaiting = eImgWait.NoWait
         gIntActivePortIndex = -1
 
@@ -683,7 +683,7 @@ Partial Public Class frmMain
                        MessageBoxButtons.OK, MessageBoxIcon.Information)
             ' Set the close reason before Close, so the value is already in place while the
             ' terminal form closes.
-            gTermmialClose = eCloseReason.ProgramRequest
+            gTerminalClose = eCloseReason.ProgramRequest
             gFrmTerminal(gIntActivePortIndex).Close()
             gImgWaiting = eImgWait.NoWait
             Exit Sub

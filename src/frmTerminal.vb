@@ -29,7 +29,7 @@ Public Class frmTerminal
     '-------------------------------------------------------------------------------
     Private Sub frmTerminal_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' ユーザー操作で閉じる場合のみ確認する
-        If gTermmialClose <> eCloseReason.ProgramRequest Then
+        If gTerminalClose <> eCloseReason.ProgramRequest Then
             If MessageBox.Show("ポートを閉じて通信を停止します。" & Environment.NewLine & "よろしいですか？", _
                                My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
                 e.Cancel = True
@@ -49,13 +49,13 @@ Public Class frmTerminal
         If gIntActivePortIndex = ComSettingNo Then
             gIntActivePortIndex = -1
         End If
-        gTermmialClose = eCloseReason.None
+        gTerminalClose = eCloseReason.None
     End Sub
 
     '-------------------------------------------------------------------------------
     '　コマンド送信
     '-------------------------------------------------------------------------------
-    Public Sub SendComand()
+    Public Sub SendCommand()
         Dim wIntRet As Integer
 
         wIntRet = vbWelHwCom_CmndSend(gTypComInf(ComSettingNo).ComID, txtSerialCmnd.Text)
@@ -125,7 +125,7 @@ Public Class frmTerminal
     '　[送信]ボタンクリック
     '-------------------------------------------------------------------------------
     Private Sub btnSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSend.Click
-        SendComand()
+        SendCommand()
     End Sub
 
     '-------------------------------------------------------------------------------

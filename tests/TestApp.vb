@@ -66,10 +66,10 @@ Friend Module TestApp
     ''' <summary>Closes the windows that a test left open and restores the defaults of both tabs, so that the next test starts afresh.</summary>
     Private Sub CloseOthers()
         For Each wForm As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot pMain).ToList
-            gTermmialClose = eCloseReason.ProgramRequest
+            gTerminalClose = eCloseReason.ProgramRequest
             wForm.Close()
         Next
-        gTermmialClose = eCloseReason.None
+        gTerminalClose = eCloseReason.None
         gTypOption = New typOption
         pMain.TabControl1.SelectedIndex = 1
         pMain.cmdCancel01.PerformClick()
