@@ -1,8 +1,8 @@
 Public Class frmComSetting
 
     ''' <summary>
-    ''' Must be set before the form is shown. It picks both the gTypComInf slot and the settings
-    ''' section, e.g. 2 gives section "COM2".
+    ''' Must be set before the form is shown. It picks both the gTypComInf slot and the key in the
+    ''' COM_SETTING section, e.g. 2 gives key "COM2".
     ''' </summary>
     Public ComSettingNo As Integer
 
@@ -41,13 +41,13 @@ Public Class frmComSetting
     ''' </summary>
     Private Function ReadIniComSettingData() As Boolean
         Dim i, idata As Integer
-        Dim sSection As String
+        Dim sKey As String
         Dim sData As String
         Dim sReadStr() As String
 
-        sSection = "COM" & ComSettingNo.ToString
+        sKey = "COM" & ComSettingNo.ToString
         Try
-            sData = GblComFunc.GetINIValue(sSection, "COM_SETTING", GblComm.gStrIniFileName)
+            sData = GblComFunc.GetINIValue(sKey, "COM_SETTING", GblComm.gStrIniFileName)
             sReadStr = sData.Split(","c)
             If sReadStr.Length < 9 Then
                 Return True
@@ -102,9 +102,9 @@ Public Class frmComSetting
     Private Function WriteIniComSettingData() As Boolean
         Dim cmbItm As CmbItemList
         Dim sData As String = ""
-        Dim sSection As String
+        Dim sKey As String
 
-        sSection = "COM" & ComSettingNo.ToString
+        sKey = "COM" & ComSettingNo.ToString
         Try
             ' Requires a selected port. It is called only after chkComSettingData has passed.
             cmbItm = CType(cmbPortNo.Items(cmbPortNo.SelectedIndex), CmbItemList)
@@ -117,7 +117,7 @@ Public Class frmComSetting
             sData &= cmbPrefix.SelectedIndex.ToString & ","
             sData &= cmbPostfix.SelectedIndex.ToString & ","
             sData &= txtTimeout.Text.Trim
-            GblComFunc.SetINIValue(sData, sSection, "COM_SETTING", GblComm.gStrIniFileName)
+            GblComFunc.SetINIValue(sData, sKey, "COM_SETTING", GblComm.gStrIniFileName)
             Return True
         Catch ex As Exception
             MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
