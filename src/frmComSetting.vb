@@ -190,7 +190,6 @@ Public Class frmComSetting
     End Function
 
     Private Sub frmComSetting_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim i As Integer
         Dim PortNo As Integer
         Dim objWMIService As Object = GetObject("winmgmts:\\.\root\cimv2")
         Dim PortName As Object
@@ -266,7 +265,7 @@ Public Class frmComSetting
         If Not chkComSettingData() Then
             Exit Sub
         End If
-        Dim PortNo, Baud, DataB, StopB, Parity, Flow, Timeout As Integer
+        Dim PortNo, Baud, DataB, StopB, Parity, Flow As Integer
         cmbItm = CType(cmbPortNo.Items(cmbPortNo.SelectedIndex), CmbItemList)
         PortNo = cmbItm.ItemData
         cmbItm = CType(cmbBaud.Items(cmbBaud.SelectedIndex), CmbItemList)

@@ -206,7 +206,6 @@ Public Class frmCommand
     '　タイマーイベント
     '-------------------------------------------------------------------------------
     Private Sub timerCmnd_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerCmnd.Tick
-        Dim StrSerialCmnd As String                 ' コマンド
         '===============================================================================
         ' [中止]ボタンクリック等
         '===============================================================================

@@ -357,10 +357,7 @@ Partial Public Class frmMain
         Dim wTextbox As TextBox = sender
         ' Text shorter than the minimum length 1, an empty box, is accepted and stays empty. Only
         ' a non-digit puts back the last accepted text.
-        Dim wLenMin As Short = 1
-        Dim wIsNum As Boolean = True
-
-        Call TextBoxInputCheck(wTextbox, wLenMin, wIsNum)
+        Call TextBoxInputCheck(wTextbox, 1, True)
 
     End Sub
 
