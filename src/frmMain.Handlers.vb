@@ -63,11 +63,11 @@ Partial Public Class frmMain
         cmbImgSnp04.Items.Add(New CmbItemList("大", 96))
 
         ' ラベル
-        lblSnpUnit00.Text = "　" & 0 & "～" & 7874 & "(" & 7874 & ")"
-        lblSnpUnit01.Text = "　" & 0 & "～" & 255 & "(" & 25 & ")"
-        lblSnpUnit02.Text = "　" & 0 & "～" & 10 & "(" & 6 & ")"
-        lblSnpUnit03.Text = "　" & 0 & "～" & 255 & "(" & 90 & ")"
-        lblSnpUnit04.Text = "　" & 0 & "～" & 99 & "(" & 50 & ")"
+        lblSnpUnit00.Text = "　0～7874(7874)"
+        lblSnpUnit01.Text = "　0～255(25)"
+        lblSnpUnit02.Text = "　0～10(6)"
+        lblSnpUnit03.Text = "　0～255(90)"
+        lblSnpUnit04.Text = "　0～99(50)"
 
         ' スナップ保存ファイル設定の表示
         Call InitImgSnp()
@@ -147,16 +147,16 @@ Partial Public Class frmMain
         cmbImgShp11.Items.Add(New CmbItemList("あり", 1))
 
         ' ラベル
-        lblShpUnit00.Text = "　" & 0 & "～" & 100 & "(" & 50 & ")"
-        lblShpUnit01.Text = "　" & 0 & "～" & 1000 & "(" & 0 & ")"
-        lblShpUnit02.Text = "　" & 0 & "～" & 24 & "(" & 0 & ")"
-        lblShpUnit03.Text = "　" & 0 & "～" & 255 & "(" & 0 & ")"
+        lblShpUnit00.Text = "　0～100(50)"
+        lblShpUnit01.Text = "　0～1000(0)"
+        lblShpUnit02.Text = "　0～24(0)"
+        lblShpUnit03.Text = "　0～255(0)"
         ' These ranges give no default.
-        lblShpUnit04.Text = "　" & 0 & "～" & 843
-        lblShpUnit05.Text = "　" & 0 & "～" & 843
-        lblShpUnit06.Text = "　" & 0 & "～" & 639
-        lblShpUnit07.Text = "　" & 0 & "～" & 639
-        lblShpUnit08.Text = "　" & 0 & "～" & 238
+        lblShpUnit04.Text = "　0～843"
+        lblShpUnit05.Text = "　0～843"
+        lblShpUnit06.Text = "　0～639"
+        lblShpUnit07.Text = "　0～639"
+        lblShpUnit08.Text = "　0～238"
 
         ' 画像出力設定の表示
         Call InitImgShp()
