@@ -20,7 +20,7 @@ Partial Public Class frmMain
         ' グローバル変数初期化
         gStrIniFolderName = ""                  ' INIファイルフォルダ名
         gStrIniFileName = ""                    ' INIファイル名
-        gStrCurrentFolder = ""                  ' Kimファイルフォルダ名
+        gStrCurrentFolder = ""                  ' Imgsファイルフォルダ名
         gStrImgsFileName = ""                   ' Imgsファイル
         ' No close reason yet. It is set only when this program closes a terminal itself.
         gTerminalClose = eCloseReason.None
@@ -39,12 +39,12 @@ Partial Public Class frmMain
         cmbImgSnp00.Items.Add(New CmbItemList("フォトスタイル", 1))
         cmbImgSnp00.Items.Add(New CmbItemList("マニュアルスタイル", 2))
 
-        ' スナップトリガー
+        ' ビープ
         cmbImgSnp01.Items.Clear()
         cmbImgSnp01.Items.Add(New CmbItemList("なし", 0))
         cmbImgSnp01.Items.Add(New CmbItemList("あり", 1))
 
-        ' トリガ読み取り世代数
+        ' LED照明
         cmbImgSnp02.Items.Clear()
         cmbImgSnp02.Items.Add(New CmbItemList("なし", 0))
         cmbImgSnp02.Items.Add(New CmbItemList("あり", 1))
@@ -54,7 +54,7 @@ Partial Public Class frmMain
         cmbImgSnp03.Items.Add(New CmbItemList("すぐに撮影", 0))
         cmbImgSnp03.Items.Add(New CmbItemList("トリガで撮影", 1))
 
-        ' 赤ライン
+        ' ゲイン
         cmbImgSnp04.Items.Clear()
         cmbImgSnp04.Items.Add(New CmbItemList("なし", 0))
         ' The values 40, 64 and 96 for small, medium and large are sent as they are.
@@ -85,12 +85,12 @@ Partial Public Class frmMain
         cmbImgShp00.Items.Add(New CmbItemList("BMP", 8))
         cmbImgShp00.Items.Add(New CmbItemList("BMP非圧縮未加工", 15))
 
-        ' 記録サイズ
+        ' グレースケール
         cmbImgShp01.Items.Clear()
         cmbImgShp01.Items.Add(New CmbItemList("グレースケール", 8))
         cmbImgShp01.Items.Add(New CmbItemList("白黒", 1))
 
-        ' 記録イメージ
+        ' イメージ反転
         cmbImgShp02.Items.Clear()
         ' Plain strings, not CmbItemList. Only the index or the text can be read back from this
         ' list.
@@ -105,43 +105,43 @@ Partial Public Class frmMain
         cmbImgShp03.Items.Add(New CmbItemList("１８０度(上下反転)", 2))
         cmbImgShp03.Items.Add(New CmbItemList("左９０度", 3))
 
-        ' 記録ピクセル
+        ' ぼかし
         cmbImgShp04.Items.Clear()
         cmbImgShp04.Items.Add(New CmbItemList("なし", 0))
         cmbImgShp04.Items.Add(New CmbItemList("あり", 1))
 
-        ' 境界線除去
+        ' 光沢補正
         cmbImgShp05.Items.Clear()
         cmbImgShp05.Items.Add(New CmbItemList("なし", 0))
         cmbImgShp05.Items.Add(New CmbItemList("あり", 1))
 
-        ' 性質調整
+        ' 無限遠フィルタ
         cmbImgShp06.Items.Clear()
         cmbImgShp06.Items.Add(New CmbItemList("使用しない", 0))
         cmbImgShp06.Items.Add(New CmbItemList("使用する", 1))
 
-        ' 性質調整
+        ' ヒストグラムストレッチ
         cmbImgShp07.Items.Clear()
         cmbImgShp07.Items.Add(New CmbItemList("使用しない", 0))
         cmbImgShp07.Items.Add(New CmbItemList("使用する", 1))
 
-        ' ピクセル位置修正
+        ' 送信プロトコル
         cmbImgShp08.Items.Clear()
         ' The only entry carries the value 2, not 0.
         cmbImgShp08.Items.Add(New CmbItemList("なし", 2))
 
-        ' 品質優先度
+        ' ピクセル送信
         cmbImgShp09.Items.Clear()
         cmbImgShp09.Items.Add(New CmbItemList("全ピクセル", 1))
         cmbImgShp09.Items.Add(New CmbItemList("２ピクセルごと", 2))
         cmbImgShp09.Items.Add(New CmbItemList("３ピクセルごと", 3))
 
-        ' ポイント処理
+        ' ヒストグラム送信
         cmbImgShp10.Items.Clear()
         cmbImgShp10.Items.Add(New CmbItemList("なし", 0))
         cmbImgShp10.Items.Add(New CmbItemList("あり", 1))
 
-        ' 幾何歪補正
+        ' ノイズ低減
         cmbImgShp11.Items.Clear()
         cmbImgShp11.Items.Add(New CmbItemList("なし", 0))
         cmbImgShp11.Items.Add(New CmbItemList("あり", 1))
